@@ -182,4 +182,73 @@ Partial Public Class Form1
 
     End Sub
 
+    Private Sub ToolStripButton4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton4.Click
+        On Error Resume Next
+        OpenFileDialog1.Title = "Dateien hinzufügen"
+        OpenFileDialog1.Multiselect = True
+        OpenFileDialog1.FileName = ""
+        If OpenFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
+        Else
+            Exit Sub
+        End If
+        Dim i
+        For i = 0 To OpenFileDialog1.FileNames.Count - 1
+            ListView2.Items.Add(OpenFileDialog1.FileNames(i).ToString).SubItems.Add("Gesperrt")
+        Next
+        ToolStrip3.Visible = True
+    End Sub
+
+    Private Sub ToolStripButton5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton5.Click
+        On Error Resume Next
+        Do While ListView2.SelectedItems.Count > 0
+            ListView2.SelectedItems(0).Remove()
+        Loop
+        ToolStrip3.Visible = True
+    End Sub
+
+    Private Sub ToolStripButton2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton2.Click, ToolStripButton3.Click
+        On Error Resume Next
+        ' Sperren and Entsperren only mark the rows; the locks change when the changes are applied.
+        For Each Zeile As ListViewItem In ListView2.SelectedItems
+            If sender Is ToolStripButton2 Then Zeile.SubItems(1).Text = "Gesperrt" Else Zeile.SubItems(1).Text = "Entsperrt"
+        Next
+        ToolStrip3.Visible = True
+    End Sub
+
+    Private Sub ToolStripButton6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripButton6.Click
+        On Error Resume Next
+        UpdateFileStatus()
+        ToolStrip3.Visible = False
+    End Sub
+
+    Private Sub ToolStripComboBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.Click
+        On Error Resume Next
+        Timer9.Enabled = True
+    End Sub
+
+    Private Sub Timer9_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Timer9.Tick
+        On Error Resume Next
+        ' The timer waits until the chosen state differs from the stored one.
+        Dim Status = 1
+        If ToolStripComboBox1.Text = "Schutz nicht aktiv" Then Status = 0
+        If GetSetting("BackProtection Platform", "settings", "Status", 1) = Status Then Exit Sub
+        Timer9.Enabled = False
+        SaveSetting("BackProtection Platform", "settings", "Status", Status)
+        Panel6.Enabled = (Status = 1)
+        Panel7.Enabled = (Status = 1)
+        Panel8.Enabled = (Status = 1)
+        If Status = 0 Then
+            Dim x
+            For x = 0 To 250
+                FileClose(5 + x)
+            Next
+            For Each Watcher As IO.FileSystemWatcher In New IO.FileSystemWatcher() {FileSystemWatcher1, FileSystemWatcher2, FileSystemWatcher3, FileSystemWatcher4, FileSystemWatcher5, FileSystemWatcher6, FileSystemWatcher7, FileSystemWatcher8, FileSystemWatcher9, FileSystemWatcher10, FileSystemWatcher11}
+                Watcher.EnableRaisingEvents = False
+            Next
+        Else
+            WatchHDDs()
+        End If
+        UpdateFileStatus()
+    End Sub
+
 End Class

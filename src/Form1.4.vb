@@ -230,6 +230,10 @@ skipfile:
 
         Me.Timer12.Enabled = True
 
+        ' The listed files are locked, with Form13 as progress window while StartUp is 1.
+        UpdateFileStatus()
+        WatchHDDs()
+
         ' Reset only when the load runs to the end. The early exits leave it at 1.
         StartUp = 0
         GoTo Ende

@@ -131,6 +131,11 @@ Partial Public Class Form1
         Form3.ShowDialog()
     End Sub
 
+    Private Sub EndbenutzerLizenzvertragEinsehenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles EndbenutzerLizenzvertragEinsehenToolStripMenuItem.Click
+        On Error Resume Next
+        Form4.ShowDialog()
+    End Sub
+
     Private Sub BeendenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem1.Click
         On Error Resume Next
         Me.Close()

@@ -1,0 +1,3 @@
+Public Class Form15
+
+End Class

@@ -1,0 +1,14 @@
+Public Class Form4
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        On Error Resume Next
+        SaveSetting("BackProtection Platform", "boot", "eulaaccepted", 1)
+        Me.Close()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Declining ends the program at once: nothing is stored and no file gets locked.
+        End
+    End Sub
+
+End Class
