@@ -260,7 +260,7 @@ Ende:
 
         Panel2.Height = Panel4.Height - 8
 
-        Panel8.Height = 540 - Panel8.Top
+        Panel8.Height = Panel5.Height - Panel8.Top
 
         PictureBox1.Width = Panel2.Width
         PictureBox1.Height = 200
