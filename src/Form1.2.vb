@@ -221,7 +221,8 @@ Partial Public Class Form1
         ToolStrip3.Visible = False
     End Sub
 
-    Private Sub ToolStripComboBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.Click
+    Private Sub ToolStripComboBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripComboBox1.Click, ToolStripComboBox1.DropDown
+        ' Mono raises no Click for a tool strip combo box, only DropDown when its list opens.
         On Error Resume Next
         Timer9.Enabled = True
     End Sub
