@@ -29,6 +29,8 @@ Public Module Ui
                                 Catch ex As Exception
                                     failure = ex
                                 Finally
+                                    ' The check helper answers before the next test clears the settings.
+                                    WaitFor(Function() Not Main.Timer11.Enabled, 20)
                                     Answerer.Dispose()
                                     Main.Text = "__demo_end"
                                     Main.Dispose()
@@ -78,7 +80,7 @@ Public Module Ui
     End Function
 
     ''' <summary>Queues the buttons to press in the next modal dialogs; a text with a "/" is typed
-    ''' into a file dialog instead.</summary>
+    ''' into a file dialog as its file names instead.</summary>
     Public Sub Answer(ByVal ParamArray buttons() As String)
         For Each b In buttons
             Answers.Enqueue(b)
@@ -103,6 +105,25 @@ Public Module Ui
         Return IO.File.ReadAllText(Explorer)
     End Function
 
+    Public Function Status(ByVal path As String) As String
+        Return Main.ListView2.Items.Cast(Of ListViewItem).Single(Function(i) i.Text = path).SubItems(1).Text
+    End Function
+
+    Public Sub SelectOnly(ByVal path As String)
+        For Each row As ListViewItem In Main.ListView2.Items
+            row.Selected = (row.Text = path)
+        Next
+    End Sub
+
+    Public Function IsLocked(ByVal path As String) As Boolean
+        Try
+            IO.File.ReadAllText(path)
+            Return False
+        Catch ex As IO.IOException
+            Return True
+        End Try
+    End Function
+
     Public Function Protocol() As String
         Return IO.File.ReadAllText(Work & "BackProtection 9 - Protokoll.txt")
     End Function
@@ -120,7 +141,7 @@ Public Module Ui
             End If
             Dim wanted As String = Answers.Dequeue()
             If wanted.Contains("/") Then
-                Controls(f).OfType(Of ComboBox).First().Text = wanted
+                Controls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = wanted
                 wanted = "Open"
             End If
             Controls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = wanted).PerformClick()

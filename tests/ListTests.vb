@@ -1,0 +1,86 @@
+Public Class ListTests
+
+    <Fact>
+    Public Sub FilesAreAddedLockedUnlockedRemovedAndApplied()
+        Run(Sub()
+                Dim data = Start()
+                Dim a = data & "/a.txt", b = data & "/b.txt"
+                IO.File.WriteAllText(a, "a")
+                IO.File.WriteAllText(b, "b")
+                Answer("""" & a & """ """ & b & """")
+                Main.ToolStripButton4.PerformClick()
+                Assert.Equal("Gesperrt", Status(a))
+                Assert.Equal("Gesperrt", Status(b))
+                Assert.True(Main.ToolStrip3.Visible)
+                Assert.False(IsLocked(a))
+
+                SelectOnly(b)
+                Main.ToolStripButton3.PerformClick()
+                Main.ToolStripButton6.PerformClick()
+                Assert.False(Main.ToolStrip3.Visible)
+                Assert.True(IsLocked(a))
+                Assert.False(IsLocked(b))
+                Assert.Equal({b, "0", a, "1"}, IO.File.ReadAllLines(Work & "~filelist.inf"))
+                Assert.True(WaitFor(Function() Not Main.Timer11.Enabled))
+                Assert.Equal("Gesperrt", Status(a))
+                Assert.False(IO.File.Exists(Work & "~secchk.tmp"))
+
+                SelectOnly(b)
+                Main.ToolStripButton2.PerformClick()
+                SelectOnly(a)
+                Main.ToolStripButton5.PerformClick()
+                Main.ToolStripButton6.PerformClick()
+                Assert.False(IsLocked(a))
+                Assert.True(IsLocked(b))
+                Assert.Equal({b, "1"}, IO.File.ReadAllLines(Work & "~filelist.inf"))
+                Assert.Equal("1", GetSetting(App, "settings", "filecnt"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheHelpersReportMarksAFileThatLostItsLock()
+        Run(Sub()
+                Dim data = Prepare()
+                Dim a = data & "/a.txt"
+                IO.File.WriteAllText(a, "a")
+                IO.Directory.CreateDirectory(Work)
+                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                Main.Show()
+                Assert.True(WaitFor(Function() Not Main.Timer11.Enabled))
+                SelectOnly(a)
+                Main.ToolStripButton2.PerformClick()
+                Main.ToolStripButton6.PerformClick()
+                ' The file is replaced before the helper looks: the program still holds the old one.
+                IO.File.Delete(a)
+                IO.File.WriteAllText(a, "neu")
+                Assert.True(WaitFor(Function() Status(a) = "Sperren fehlgeschlagen"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SwitchingProtectionOffReleasesTheLocksAndOnLocksAgain()
+        Run(Sub()
+                Dim data = Prepare()
+                Dim a = data & "/a.txt"
+                IO.File.WriteAllText(a, "a")
+                IO.Directory.CreateDirectory(Work)
+                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                Main.Show()
+                Assert.True(IsLocked(a))
+
+                Main.ToolStripComboBox1.PerformClick()
+                Main.ToolStripComboBox1.Text = "Schutz nicht aktiv"
+                Assert.True(WaitFor(Function() GetSetting(App, "settings", "Status") = "0"))
+                Assert.False(IsLocked(a))
+                Assert.False(Main.Panel8.Enabled)
+                Assert.Equal({a, "1"}, IO.File.ReadAllLines(Work & "~filelist.inf"))
+
+                Main.ToolStripComboBox1.PerformClick()
+                Main.ToolStripComboBox1.Text = "Schutz aktiv"
+                Assert.True(WaitFor(Function() GetSetting(App, "settings", "Status") = "1"))
+                Assert.True(IsLocked(a))
+                Assert.True(Main.Panel8.Enabled)
+            End Sub)
+    End Sub
+
+End Class
