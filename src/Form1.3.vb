@@ -53,6 +53,36 @@ Partial Public Class Form1
         FileChanged("Umbenannt", e.FullPath, "1")
     End Sub
 
+    Private Sub FileSystemWatchers_Changed(ByVal sender As System.Object, ByVal e As System.IO.FileSystemEventArgs) Handles _
+            FileSystemWatcher2.Changed, FileSystemWatcher2.Created, FileSystemWatcher2.Deleted, FileSystemWatcher2.Renamed, _
+            FileSystemWatcher3.Changed, FileSystemWatcher3.Created, FileSystemWatcher3.Deleted, FileSystemWatcher3.Renamed, _
+            FileSystemWatcher4.Changed, FileSystemWatcher4.Created, FileSystemWatcher4.Deleted, FileSystemWatcher4.Renamed, _
+            FileSystemWatcher5.Changed, FileSystemWatcher5.Created, FileSystemWatcher5.Deleted, FileSystemWatcher5.Renamed, _
+            FileSystemWatcher6.Changed, FileSystemWatcher6.Created, FileSystemWatcher6.Deleted, FileSystemWatcher6.Renamed, _
+            FileSystemWatcher7.Changed, FileSystemWatcher7.Created, FileSystemWatcher7.Deleted, FileSystemWatcher7.Renamed, _
+            FileSystemWatcher8.Changed, FileSystemWatcher8.Created, FileSystemWatcher8.Deleted, FileSystemWatcher8.Renamed, _
+            FileSystemWatcher9.Changed, FileSystemWatcher9.Created, FileSystemWatcher9.Deleted, FileSystemWatcher9.Renamed, _
+            FileSystemWatcher10.Changed, FileSystemWatcher10.Created, FileSystemWatcher10.Deleted, FileSystemWatcher10.Renamed, _
+            FileSystemWatcher11.Changed, FileSystemWatcher11.Created, FileSystemWatcher11.Deleted, FileSystemWatcher11.Renamed
+        On Error Resume Next
+        ' Watchers 2 to 11 watch the fixed drives in the order WatchHDDs gives them; the first eight
+        ' flag their drive's activity for Timer2.
+        Dim n As Object = Array.IndexOf(New Object() {FileSystemWatcher2, FileSystemWatcher3, FileSystemWatcher4, FileSystemWatcher5, FileSystemWatcher6, FileSystemWatcher7, FileSystemWatcher8, FileSystemWatcher9, FileSystemWatcher10, FileSystemWatcher11}, sender)
+        Dim art As String = "Geändert"
+        If e.ChangeType = WatcherChangeTypes.Created Then art = "Erstellt"
+        If e.ChangeType = WatcherChangeTypes.Deleted Then art = "Gelöscht"
+        If e.ChangeType = WatcherChangeTypes.Renamed Then art = "Umbenannt"
+        FileChanged(art, e.FullPath, n + 2)
+        If n = 0 Then HDDActivity0 = 1
+        If n = 1 Then HDDActivity1 = 1
+        If n = 2 Then HDDActivity2 = 1
+        If n = 3 Then HDDActivity3 = 1
+        If n = 4 Then HDDActivity4 = 1
+        If n = 5 Then HDDActivity5 = 1
+        If n = 6 Then HDDActivity6 = 1
+        If n = 7 Then HDDActivity7 = 1
+    End Sub
+
     Sub FileChanged(ByVal art As String, ByVal dn As String, ByVal bnr As String)
         On Error Resume Next
         ' A watcher often raises several events for one write. An event with the same action and
