@@ -288,6 +288,21 @@ Atomschleife2:
         Form10.WebBrowser1.Navigate("http://www.brisario.de/data/bp9updatecheck.html")
     End Sub
 
+    Private Sub TippsZurSicherheitBeimSurfenImInternetToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TippsZurSicherheitBeimSurfenImInternetToolStripMenuItem.Click
+        On Error Resume Next
+        Shell("explorer.exe ""http://www.vendor.example/backprotection/tipps/""", AppWinStyle.MaximizedFocus)
+    End Sub
+
+    Private Sub AnzeigenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AnzeigenToolStripMenuItem.Click
+        On Error Resume Next
+        Shell("explorer.exe """ & Form10.WorkDir.Text & "BackProtection 9 - Protokoll.txt""", AppWinStyle.NormalFocus)
+    End Sub
+
+    Private Sub LöschenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles LöschenToolStripMenuItem.Click
+        On Error Resume Next
+        If MsgBox("Möchten Sie eine neue Protokolldatei beginnen?" & vbCrLf & "Die bisherige Protokolldatei wird als Sicherungskopie (.bak) aufbewahrt.", MsgBoxStyle.YesNo + MsgBoxStyle.Question) = MsgBoxResult.Yes Then StartNewProtocolFile()
+    End Sub
+
     Private Sub WeitereProdukteToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles WeitereProdukteToolStripMenuItem.Click
         On Error Resume Next
         Shell("explorer.exe ""http://goto.brisario.com/023.html""", AppWinStyle.MaximizedFocus)
