@@ -11,4 +11,9 @@ Public Class Form4
         End
     End Sub
 
+    Private Sub Form4_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
+        ' Closing the window without accepting declines as well.
+        If GetSetting("BackProtection Platform", "boot", "eulaaccepted", 0) = 0 Then End
+    End Sub
+
 End Class
