@@ -134,7 +134,7 @@ Public Module Ui
             If f.Tag IsNot Nothing Then Continue For
             f.Tag = "answered"
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Seen.Add(If(text Is Nothing, f.Text, CStr(text.GetValue(f))))
+            Seen.Add(If(text Is Nothing, String.Join(vbLf, {f.Text}.Concat(Controls(f).OfType(Of Label).Select(Function(l) l.Text))), CStr(text.GetValue(f))))
             If Answers.Count = 0 Then
                 f.Close()
                 Continue For
