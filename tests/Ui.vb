@@ -4,16 +4,23 @@ Imports WindowsApplication1.My
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
 ''' <summary>
-''' Drives the program for a test. Each test body runs on a thread of its own, and so gets its own
-''' default form instances (My.Forms is per thread) and its own VB file numbers; Start gives it fresh
-''' settings and its own work folder. Modal dialogs are answered by a timer from a queue.
+''' Drives the program for a test. Each Run is one run of the program: its body runs on a thread of
+''' its own, and so gets its own default form instances (My.Forms is per thread) and its own VB file
+''' numbers. Prepare gives fresh settings and an empty work folder. Modal dialogs are answered by a
+''' timer from a queue.
 ''' </summary>
 Public Module Ui
 
     Public Const App As String = "BackProtection Platform"
     Public Seen As New List(Of String)
-    Private ReadOnly Answers As New Queue(Of String)
-    Private Answerer As Windows.Forms.Timer
+    Private ReadOnly Answers As New Queue(Of Action(Of Form))
+    Private ReadOnly Answered As New HashSet(Of Form)
+
+    ''' <summary>The home folder of the whole test run: the program reads the environment by
+    ''' index, and the VB run-time reads that table once, so HOMEPATH is set once for all tests.</summary>
+    Public ReadOnly Home As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
+    Public ReadOnly Work As String = Home & "/BackProtection/"
+    Public ReadOnly Explorer As String = AppDomain.CurrentDomain.BaseDirectory & "explorer.log"
 
     Public ReadOnly Property Main As WindowsApplication1.Form1
         Get
@@ -24,16 +31,24 @@ Public Module Ui
     Public Sub Run(ByVal body As Action)
         Dim failure As Exception = Nothing
         Dim t As New Thread(Sub()
+                                Dim answerer As New Windows.Forms.Timer With {.Interval = 100}
+                                AddHandler answerer.Tick, AddressOf AnswerDialog
+                                answerer.Start()
                                 Try
                                     body()
                                 Catch ex As Exception
                                     failure = ex
                                 Finally
-                                    ' The check helper answers before the next test clears the settings.
-                                    WaitFor(Function() Not Main.Timer11.Enabled, 20)
-                                    Answerer.Dispose()
-                                    Main.Text = "__demo_end"
-                                    Main.Dispose()
+                                    answerer.Dispose()
+                                    ' The form in use, without making a new one: each Form1 costs the process
+                                    ' eleven inotify instances (see README).
+                                    Dim last = MyProject.Forms.m_Form1
+                                    If last IsNot Nothing Then
+                                        ' The check helper answers before the next test clears the settings.
+                                        WaitFor(Function() Not last.Timer11.Enabled, 20)
+                                        last.Text = "__demo_end"
+                                        last.Dispose()
+                                    End If
                                 End Try
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
@@ -41,11 +56,6 @@ Public Module Ui
         t.Join()
         If failure IsNot Nothing Then Throw New Exception(failure.ToString())
     End Sub
-
-    ''' <summary>The home folder of the whole run: the program reads the environment by index,
-    ''' and the VB run-time reads that table once, so HOMEPATH is set once for all tests.</summary>
-    Public ReadOnly Home As String = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString("N"))
-    Public ReadOnly Work As String = Home & "/BackProtection/"
 
     ''' <summary>Fresh settings behind the install marker and no work folder; returns a new
     ''' folder for the test's own files.</summary>
@@ -66,9 +76,6 @@ Public Module Ui
         IO.File.Delete(Explorer)
         Seen.Clear()
         Answers.Clear()
-        Answerer = New Windows.Forms.Timer With {.Interval = 100}
-        AddHandler Answerer.Tick, AddressOf AnswerDialog
-        Answerer.Start()
         Return IO.Directory.CreateDirectory(IO.Path.Combine(Home, Guid.NewGuid().ToString("N"))).FullName
     End Function
 
@@ -83,8 +90,20 @@ Public Module Ui
     ''' into a file dialog as its file names instead.</summary>
     Public Sub Answer(ByVal ParamArray buttons() As String)
         For Each b In buttons
-            Answers.Enqueue(b)
+            Answers.Enqueue(Sub(f)
+                                Dim wanted As String = b
+                                If wanted.Contains("/") Then
+                                    Controls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = wanted
+                                    wanted = "Open"
+                                End If
+                                Controls(f).OfType(Of Button).First(Function(c) c.Text.Replace("&", "") = wanted).PerformClick()
+                            End Sub)
         Next
+    End Sub
+
+    ''' <summary>Queues what to do in the next modal dialog.</summary>
+    Public Sub Answer(ByVal action As Action(Of Form))
+        Answers.Enqueue(action)
     End Sub
 
     Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Double = 10) As Boolean
@@ -97,11 +116,9 @@ Public Module Ui
         Return True
     End Function
 
-    Public ReadOnly Explorer As String = AppDomain.CurrentDomain.BaseDirectory & "explorer.log"
-
     ''' <summary>Waits until the stand-in explorer.exe was asked to open something; returns what.</summary>
     Public Function Opened() As String
-        WaitFor(Function() IO.File.Exists(Explorer))
+        WaitFor(Function() IO.File.Exists(Explorer) AndAlso New IO.FileInfo(Explorer).Length > 0)
         Return IO.File.ReadAllText(Explorer)
     End Function
 
@@ -128,23 +145,17 @@ Public Module Ui
         Return IO.File.ReadAllText(Work & "BackProtection 9 - Protokoll.txt")
     End Function
 
+    ''' <summary>Records each new modal dialog (a message box's text, else the title and labels)
+    ''' and does the next queued answer; with none queued it closes the dialog.</summary>
     Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
+        Answered.RemoveWhere(Function(f) Not f.Visible)
         For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Not f.Visible OrElse TypeOf f Is WindowsApplication1.Form13 Then Continue For
-            If f.Tag IsNot Nothing Then Continue For
-            f.Tag = "answered"
+            If Not f.Modal OrElse Not f.Visible OrElse Not Answered.Add(f) OrElse TypeOf f Is WindowsApplication1.Form13 Then Continue For
             Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
             Seen.Add(If(text Is Nothing, String.Join(vbLf, {f.Text}.Concat(Controls(f).OfType(Of Label).Select(Function(l) l.Text))), CStr(text.GetValue(f))))
-            If Answers.Count = 0 Then
-                f.Close()
-                Continue For
-            End If
-            Dim wanted As String = Answers.Dequeue()
-            If wanted.Contains("/") Then
-                Controls(f).OfType(Of ComboBox).First(Function(c) c.DropDownStyle = ComboBoxStyle.DropDown).Text = wanted
-                wanted = "Open"
-            End If
-            Controls(f).OfType(Of Button).First(Function(b) b.Text.Replace("&", "") = wanted).PerformClick()
+            ' The answer runs after this tick, so that a dialog it opens is answered too.
+            Dim act As Action(Of Form) = If(Answers.Count = 0, Sub(d) d.Close(), Answers.Dequeue())
+            f.BeginInvoke(act, f)
         Next
     End Sub
 
