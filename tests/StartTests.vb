@@ -1,3 +1,5 @@
+Imports WindowsApplication1.My
+
 Public Class StartTests
 
     <Fact>
@@ -65,6 +67,57 @@ Public Class StartTests
                 Dim run = Microsoft.Win32.Registry.CurrentUser.OpenSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
                 Assert.EndsWith(""" /autorun", CStr(run.GetValue(App)))
                 Assert.Contains("nach Aktualisierungen suchen", Seen(3))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub StartWarnsOfAChangedListAndOfProtectionOff()
+        Run(Sub()
+                Dim data = Prepare()
+                Dim a = data & "/a.txt"
+                IO.File.WriteAllText(a, "a")
+                IO.Directory.CreateDirectory(Work)
+                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                SaveSetting(App, "settings", "fsz", "1")
+                SaveSetting(App, "settings", "Status", "0")
+                Main.Show()
+                Assert.True(WaitFor(Function() Seen.Count = 2))
+                Assert.Contains(Seen, Function(m) m.Contains("Liste der zu sperrenden Dateien verändert"))
+                Assert.Contains(Seen, Function(m) m.Contains("nicht aktiv"))
+                Assert.Equal("Schutz nicht aktiv", Main.ToolStripComboBox1.Text)
+                Assert.False(Main.Panel6.Enabled Or Main.Panel7.Enabled Or Main.Panel8.Enabled)
+                Assert.False(IsLocked(a))
+                Assert.Equal(CStr(FileLen(Work & "~filelist.inf")), GetSetting(App, "settings", "fsz"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALongListShowsTheLockingProgress()
+        Run(Sub()
+                Dim data = Prepare()
+                IO.Directory.CreateDirectory(Work)
+                Dim files = Enumerable.Range(0, 81).Select(Function(i) data & "/" & i & ".txt").ToList()
+                files.ForEach(Sub(f) IO.File.WriteAllText(f, f))
+                IO.File.WriteAllLines(Work & "~filelist.inf", files.SelectMany(Function(f) {f, "1"}))
+                Main.Show()
+                Dim progress = MyProject.Forms.Form13
+                Assert.False(progress.Visible)
+                Assert.True(progress.Panel2.Width >= progress.Panel1.Width)
+                Assert.True(files.All(AddressOf IsLocked))
+                Assert.Equal("81", GetSetting(App, "settings", "filecnt"))
+            End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub TheBackgroundHelperAnswersTheHeartbeat()
+        Run(Sub()
+                Prepare()
+                Main.Timer13.Interval = 100
+                Main.Show()
+                SaveSetting(App, "settings", "rchk", "1")
+                Assert.True(WaitFor(Function() GetSetting(App, "settings", "rchk") = "2"))
+                Assert.True(WaitFor(Function() GetSetting(App, "settings", "rchkrev") = "1"))
+                Assert.True(WaitFor(Function() GetSetting(App, "settings", "rchkrev") = "0"))
             End Sub)
     End Sub
 

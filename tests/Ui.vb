@@ -145,18 +145,17 @@ Public Module Ui
         Return IO.File.ReadAllText(Work & "BackProtection 9 - Protokoll.txt")
     End Function
 
-    ''' <summary>Records each new modal dialog (a message box's text, else the title and labels)
-    ''' and does the next queued answer; with none queued it closes the dialog.</summary>
+    ''' <summary>Records the innermost modal dialog when it is new (a message box's text, else the
+    ''' title and labels) and does the next queued answer; with none queued it closes it.</summary>
     Private Sub AnswerDialog(ByVal sender As Object, ByVal e As EventArgs)
-        Answered.RemoveWhere(Function(f) Not f.Visible)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Not f.Visible OrElse Not Answered.Add(f) OrElse TypeOf f Is WindowsApplication1.Form13 Then Continue For
-            Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
-            Seen.Add(If(text Is Nothing, String.Join(vbLf, {f.Text}.Concat(Controls(f).OfType(Of Label).Select(Function(l) l.Text))), CStr(text.GetValue(f))))
-            ' The answer runs after this tick, so that a dialog it opens is answered too.
-            Dim act As Action(Of Form) = If(Answers.Count = 0, Sub(d) d.Close(), Answers.Dequeue())
-            f.BeginInvoke(act, f)
-        Next
+        Answered.RemoveWhere(Function(d) Not d.Visible)
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(d) d.Modal AndAlso d.Visible AndAlso Not TypeOf d Is WindowsApplication1.Form13)
+        If f Is Nothing OrElse Not Answered.Add(f) Then Exit Sub
+        Dim text = f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Seen.Add(If(text Is Nothing, String.Join(vbLf, {f.Text}.Concat(Controls(f).OfType(Of Label).Select(Function(l) l.Text))), CStr(text.GetValue(f))))
+        ' The answer runs after this tick, so that a dialog it opens is answered too.
+        Dim act As Action(Of Form) = If(Answers.Count = 0, Sub(d) d.Close(), Answers.Dequeue())
+        f.BeginInvoke(act, f)
     End Sub
 
     Private Function Controls(ByVal parent As Control) As IEnumerable(Of Control)
