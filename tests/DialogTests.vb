@@ -5,13 +5,10 @@ Public Class DialogTests
     <Fact>
     Public Sub SecureDeleteOverwritesAndDeletesTheChosenFilesButNotALockedOne()
         Run(Sub()
-                Dim data = Prepare()
-                Dim plain = data & "/plain.bin", locked = data & "/locked.bin", link = data & "/link.bin"
+                Dim locked = PrepareList("locked.bin")(0)
+                Dim plain = locked.Replace("locked", "plain"), link = locked.Replace("locked", "link")
                 IO.File.WriteAllBytes(plain, Enumerable.Repeat(CByte(7), 100000).ToArray())
-                IO.File.WriteAllText(locked, "keep")
                 Process.Start(New ProcessStartInfo("ln", plain & " " & link) With {.UseShellExecute = False}).WaitForExit()
-                IO.Directory.CreateDirectory(Work)
-                IO.File.WriteAllLines(Work & "~filelist.inf", {locked, "1"})
                 Main.Show()
                 Answer("""" & plain & """ """ & locked & """", "Sicher löschen", "OK")
                 Main.DateienSicherLöschenToolStripMenuItem1.PerformClick()
@@ -75,13 +72,9 @@ Public Class DialogTests
 
     <Fact>
     Public Sub QuittingAsksAppliesPendingChangesAndSavesTheWindow()
-        Dim data As String = Nothing, a As String = Nothing
+        Dim a As String = Nothing
         Run(Sub()
-                data = Prepare()
-                a = data & "/a.txt"
-                IO.File.WriteAllText(a, "a")
-                IO.Directory.CreateDirectory(Work)
-                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                a = PrepareList("a.txt")(0)
                 Main.Show()
                 Dim window = Main
                 Answer("Abbrechen")

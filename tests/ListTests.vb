@@ -40,11 +40,7 @@ Public Class ListTests
     <Fact>
     Public Sub TheHelpersReportMarksAFileThatLostItsLock()
         Run(Sub()
-                Dim data = Prepare()
-                Dim a = data & "/a.txt"
-                IO.File.WriteAllText(a, "a")
-                IO.Directory.CreateDirectory(Work)
-                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                Dim a = PrepareList("a.txt")(0)
                 Main.Show()
                 Assert.True(WaitFor(Function() Not Main.Timer11.Enabled))
                 SelectOnly(a)
@@ -60,11 +56,7 @@ Public Class ListTests
     <Fact>
     Public Sub SwitchingProtectionOffReleasesTheLocksAndOnLocksAgain()
         Run(Sub()
-                Dim data = Prepare()
-                Dim a = data & "/a.txt"
-                IO.File.WriteAllText(a, "a")
-                IO.Directory.CreateDirectory(Work)
-                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                Dim a = PrepareList("a.txt")(0)
                 Main.Show()
                 Assert.True(IsLocked(a))
 

@@ -73,11 +73,7 @@ Public Class StartTests
     <Fact>
     Public Sub StartWarnsOfAChangedListAndOfProtectionOff()
         Run(Sub()
-                Dim data = Prepare()
-                Dim a = data & "/a.txt"
-                IO.File.WriteAllText(a, "a")
-                IO.Directory.CreateDirectory(Work)
-                IO.File.WriteAllLines(Work & "~filelist.inf", {a, "1"})
+                Dim a = PrepareList("a.txt")(0)
                 SaveSetting(App, "settings", "fsz", "1")
                 SaveSetting(App, "settings", "Status", "0")
                 Main.Show()
@@ -94,11 +90,7 @@ Public Class StartTests
     <Fact>
     Public Sub ALongListShowsTheLockingProgress()
         Run(Sub()
-                Dim data = Prepare()
-                IO.Directory.CreateDirectory(Work)
-                Dim files = Enumerable.Range(0, 81).Select(Function(i) data & "/" & i & ".txt").ToList()
-                files.ForEach(Sub(f) IO.File.WriteAllText(f, f))
-                IO.File.WriteAllLines(Work & "~filelist.inf", files.SelectMany(Function(f) {f, "1"}))
+                Dim files = PrepareList(Enumerable.Range(0, 81).Select(Function(i) i & ".txt").ToArray())
                 Main.Show()
                 Dim progress = MyProject.Forms.Form13
                 Assert.False(progress.Visible)

@@ -79,6 +79,19 @@ Public Module Ui
         Return IO.Directory.CreateDirectory(IO.Path.Combine(Home, Guid.NewGuid().ToString("N"))).FullName
     End Function
 
+    ''' <summary>Prepares, writes the named files into the test's own folder and lists them in the
+    ''' work folder as locked; returns their paths.</summary>
+    Public Function PrepareList(ByVal ParamArray names() As String) As String()
+        Dim data As String = Prepare()
+        Dim paths = names.Select(Function(n) data & "/" & n).ToArray()
+        For Each path In paths
+            IO.File.WriteAllText(path, path)
+        Next
+        IO.Directory.CreateDirectory(Work)
+        IO.File.WriteAllLines(Work & "~filelist.inf", paths.SelectMany(Function(path) {path, "1"}))
+        Return paths
+    End Function
+
     ''' <summary>Starts the main window as the program does; returns the test's own folder.</summary>
     Public Function Start() As String
         Dim data As String = Prepare()
