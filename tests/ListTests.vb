@@ -24,6 +24,7 @@ Public Class ListTests
                 Assert.True(WaitFor(Function() Not Main.Timer11.Enabled))
                 Assert.Equal("Gesperrt", Status(a))
                 Assert.False(IO.File.Exists(Work & "~secchk.tmp"))
+                Assert.DoesNotContain("nicht gesperrt", Protocol())
 
                 SelectOnly(b)
                 Main.ToolStripButton2.PerformClick()
@@ -47,9 +48,13 @@ Public Class ListTests
                 Main.ToolStripButton2.PerformClick()
                 Main.ToolStripButton6.PerformClick()
                 ' The file is replaced before the helper looks: the program still holds the old one.
+                Answer("OK")
                 IO.File.Delete(a)
                 IO.File.WriteAllText(a, "neu")
-                Assert.True(WaitFor(Function() Status(a) = "Sperren fehlgeschlagen"))
+                Assert.True(WaitFor(Function() Seen.Contains("Mindestens eine Datei konnte nicht gesperrt werden." & vbCrLf & "Bitte überprüfen Sie die Liste ""Gesperrte Dateien"".")))
+                Assert.Equal("Sperren fehlgeschlagen", Status(a))
+                Assert.Contains(": (!) Mindestens eine Datei konnte nicht gesperrt werden (!)", Protocol())
+                Assert.True(Main.Timer14.Enabled)
             End Sub)
     End Sub
 
