@@ -107,7 +107,8 @@ Partial Public Class Form1
             ' With more than 5 entries, one is removed before adding, so this method keeps the
             ' list at 6 or fewer.
             If ListView1.Items.Count > 5 Then ListView1.Items.RemoveAt(ListView1.Items.Count - 1)
-            ' The counter is untyped and starts unset; the first increment makes it 1.
+            ' Form1_Load starts the counter at 10000000, so the numbers keep eight digits: the list,
+            ' sorted descending, shows the newest first, and the row removed above is the oldest.
             LV2Up += 1
             With ListView1.Items.Add(LV2Up)
                 .SubItems.Add(Format(Now, "dd.MM.yyyy HH:mm:ss"))

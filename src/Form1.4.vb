@@ -135,6 +135,7 @@ skipuidcheck:
             ' with spaces intact.
             REG = My.Computer.Registry.CurrentUser.CreateSubKey("Software\Microsoft\Windows\CurrentVersion\Run")
             REG.SetValue("BackProtection Platform", """" & System.Reflection.Assembly.GetEntryAssembly().Location & """" & " /autorun")
+            REG.Close()
         End If
 
         If Command() = "/autorun" Then

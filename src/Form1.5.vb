@@ -168,7 +168,7 @@ Partial Public Class Form1
         If My.Computer.Info.OSPlatform = "Win32NT" Then Else cde = ""
         Form9.TextBox1.Text = ""
 
-        If My.Computer.Info.OSPlatform = "Win32NT" Then
+        If Not Environment.Is64BitOperatingSystem Then
             Form9.TextBox1.Text = Form9.TextBox1.Text & "Betriebssystem: " & My.Computer.Info.OSFullName & ", Version " & My.Computer.Info.OSVersion & ", 32 bit" & vbCrLf
         Else
             Form9.TextBox1.Text = Form9.TextBox1.Text & "Betriebssystem: " & My.Computer.Info.OSFullName & ", Version " & My.Computer.Info.OSVersion & ", 64 bit" & vbCrLf
@@ -244,6 +244,7 @@ Atomschleife2:
             ' The executable path is quoted so that spaces survive. The /autorun argument marks a
             ' start made at logon.
             regRun.SetValue("BackProtection Platform", """" & System.Reflection.Assembly.GetEntryAssembly.Location & """" & " /autorun")
+            regRun.Close()
             MsgBox("BackProtection wird beim Systemstart automatisch ausgeführt." & vbCrLf & vbCrLf & "Sie können diese Einstellung jederzeit unter ""Extras - Optionen"" ändern.", MsgBoxStyle.Information)
         End If
         If response = 7 Then
@@ -255,6 +256,7 @@ Atomschleife2:
             ' DeleteValue throws if the value is absent. Resume Next skips that, so the message
             ' still appears.
             regRun.DeleteValue("BackProtection Platform")
+            regRun.Close()
             MsgBox("Sie können diese Einstellung jederzeit unter ""Extras - Optionen"" ändern.", MsgBoxStyle.Information)
         End If
         ' This runs after either answer, so the update check always follows the startup question.

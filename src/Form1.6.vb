@@ -33,8 +33,9 @@ Partial Public Class Form1
         Dim ZeileF As String
         Dim Index
 
-        ' Every line before "#ok" is the path of a file that could not be locked; "#ok" marks the
-        ' end of the helper's report.
+        ' Each line is the path of a file that could not be locked; the report is only "#ok" when
+        ' every file was locked. The helper writes it as ~secchk2.tmp and renames it when done, so
+        ' it is never read half written.
         Do While Not EOF(4)
             ZeileF = LineInput(4)
             If ZeileF = "#ok" Then
@@ -149,13 +150,13 @@ Partial Public Class Form1
     Private Sub Timer15_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer15.Tick
         On Error Resume Next
         Timer15.Enabled = False
-        MsgBox("Der Schutz ist auf ""nicht aktiv"" gesetzt.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.Question)
+        MsgBox("Der Schutz ist auf ""nicht aktiv"" gesetzt.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal)
     End Sub
 
     Private Sub Timer16_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Timer16.Tick
         On Error Resume Next
         Timer16.Enabled = False
-        MsgBox("Möglicherweise wurde die Liste der zu sperrenden Dateien verändert oder beschädigt. Bitte überprüfen Sie vorsichtshalber Ihre Dateiauswahl.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal Or MsgBoxStyle.Question)
+        MsgBox("Möglicherweise wurde die Liste der zu sperrenden Dateien verändert oder beschädigt. Bitte überprüfen Sie vorsichtshalber Ihre Dateiauswahl.", MsgBoxStyle.OkOnly Or MsgBoxStyle.Critical Or MsgBoxStyle.SystemModal)
     End Sub
 
     Private Sub SoftwareSupportToolStripMenuItem_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles SoftwareSupportToolStripMenuItem.Click

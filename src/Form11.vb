@@ -14,6 +14,7 @@ Public Class Form11
         Else
             regRun.DeleteValue("BackProtection Platform")
         End If
+        regRun.Close()
         Form1.WatchHDDs()
         Me.Close()
     End Sub
