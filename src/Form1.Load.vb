@@ -117,7 +117,7 @@ skipuidcheck:
 
         MkDir(Form10.WorkDir.Text)
         Frozen = 0
-        LV2Up = 10000000
+        ChangeNumber = 10000000
 
         Dim ProtocolFileLength
         ' If FileLen fails for a missing log, the 0 stays and a new log file is started.
@@ -156,21 +156,21 @@ skipuidcheck:
 
         'file list
         Dim part1, part2 As String
-        Dim flch
+        Dim ListChanged
 
         ' With neither date nor size stored, change detection is skipped.
         If GetSetting("BackProtection Platform", "settings", "fdt") = "" And GetSetting("BackProtection Platform", "settings", "fsz") = "" Then GoTo skipfile
         If Format(FileDateTime(Form10.WorkDir.Text & "~filelist.inf"), "Long Date") = Format(GetSetting("BackProtection Platform", "settings", "fdt"), "Long Date") Then GoTo skipfiledatum
-        flch = 1
+        ListChanged = 1
 skipfiledatum:
         If Format(FileDateTime(Form10.WorkDir.Text & "~filelist.inf"), "Long Time") = Format(GetSetting("BackProtection Platform", "settings", "fdt"), "Long Time") Then GoTo skipfiledatum1
-        flch = 1
+        ListChanged = 1
 
 skipfiledatum1:
 
         If Str(FileLen(Form10.WorkDir.Text & "~filelist.inf")) = Str(GetSetting("BackProtection Platform", "settings", "fsz")) Then GoTo skipfilegröße
 
-        flch = 1
+        ListChanged = 1
 skipfilegröße:
 
 
@@ -178,10 +178,10 @@ skipfilegröße:
         Dim ListFileLength As Object = -1
         ListFileLength = FileLen(Form10.WorkDir.Text & "~filelist.inf")
 
-        If ListFileLength = -1 Then flch = 1
+        If ListFileLength = -1 Then ListChanged = 1
 
 
-        If flch = 1 Then SaveSetting("BackProtection Platform", "settings", "fdt", FileDateTime(Form10.WorkDir.Text & "~filelist.inf")) : SaveSetting("BackProtection Platform", "settings", "fsz", FileLen(Form10.WorkDir.Text & "~filelist.inf")) : Timer16.Enabled = True
+        If ListChanged = 1 Then SaveSetting("BackProtection Platform", "settings", "fdt", FileDateTime(Form10.WorkDir.Text & "~filelist.inf")) : SaveSetting("BackProtection Platform", "settings", "fsz", FileLen(Form10.WorkDir.Text & "~filelist.inf")) : Timer16.Enabled = True
 
 skipfile:
 
@@ -195,14 +195,14 @@ skipfile:
             If part1 = "" Then Exit For
             part2 = LineInput(1)
 
-            Dim ewLI As ListViewItem = ListView2.Items.Add(part1)
+            Dim Entry As ListViewItem = ListView2.Items.Add(part1)
             If part2 = "1" Then
-                ewLI.SubItems.Add("Gesperrt")
+                Entry.SubItems.Add("Gesperrt")
             Else
-                ewLI.SubItems.Add("Entsperrt")
+                Entry.SubItems.Add("Entsperrt")
             End If
 
-            ewLI = Nothing
+            Entry = Nothing
             If EOF(1) = True Then Exit For
         Next
 

@@ -10,19 +10,19 @@ Partial Public Class Form1
         Timer11.Enabled = False
         Timer11.Interval = 1000
 
-        Dim bhk As Object = 0
+        Dim ReportLength As Object = 0
         Dim KFehler
 
-        ' Under On Error Resume Next a missing file leaves bhk at 0, so "not there yet" and
-        ' "empty" are both treated as waiting.
-        bhk = FileLen(Form10.WorkDir.Text & "~secchk.tmp")
+        ' Under On Error Resume Next a missing file leaves ReportLength at 0, so "not there yet"
+        ' and "empty" are both treated as waiting.
+        ReportLength = FileLen(Form10.WorkDir.Text & "~secchk.tmp")
 
-        If bhk = 0 Then
+        If ReportLength = 0 Then
             ' TryIfOk starts empty and counts up, so after 15 empty retries at 1000 ms (about 15
             ' seconds) the helper is taken as not started.
             If TryIfOk >= 15 Then
                 KFehler = 2
-                GoTo 10
+                GoTo Melden
             End If
             TryIfOk = TryIfOk + 1
             Timer11.Enabled = True
@@ -48,7 +48,7 @@ Partial Public Class Form1
                 ' Timer14.
                 If Fehlergef = 1 Then
                     KFehler = 0
-                    GoTo 10
+                    GoTo Melden
                 End If
 
                 Exit Sub
@@ -63,7 +63,7 @@ Partial Public Class Form1
             Next Index
         Loop
         FileClose(4)
-10:
+Melden:
         ' Every path that reaches the label starts the periodic lock check, including a helper
         ' that never answered.
         Timer14.Enabled = True

@@ -76,7 +76,7 @@ Partial Public Class Form1
             Me.Cursor = Cursors.WaitCursor
 
             Dim inc As Object
-            Dim fl2 As Object
+            Dim ProgressWidth As Object
 
             ''sperre alle dateien
             If StartUp = 1 And ListView2.Items.Count > 80 Then
@@ -123,9 +123,9 @@ Partial Public Class Form1
 
                     '' Wenn wir mit großen listen zutun haben
                     If StartUp = 1 And ListView2.Items.Count > 80 Then
-                        ' fl2 starts empty, which counts as 0 on the first step.
-                        fl2 = fl2 + inc
-                        Form13.Panel2.Width = fl2
+                        ' ProgressWidth starts empty, which counts as 0 on the first step.
+                        ProgressWidth = ProgressWidth + inc
+                        Form13.Panel2.Width = ProgressWidth
                         Form13.Refresh()
                     End If
 

@@ -55,11 +55,11 @@ Partial Public Class Form1
         ' The string operands are converted back to numbers for the division. With 8192 MB total
         ' and 2048 MB available, the result is 25. Str keeps its leading space here, which
         ' separates the number from the colon.
-        Dim fra As String = Str(Fix((100 / My.Computer.Info.TotalPhysicalMemory.ToString * My.Computer.Info.AvailablePhysicalMemory.ToString)))
-        Dim vir As String = Str(Fix((100 / My.Computer.Info.TotalVirtualMemory.ToString * My.Computer.Info.AvailableVirtualMemory.ToString)))
+        Dim FreeRam As String = Str(Fix((100 / My.Computer.Info.TotalPhysicalMemory.ToString * My.Computer.Info.AvailablePhysicalMemory.ToString)))
+        Dim FreeVirtual As String = Str(Fix((100 / My.Computer.Info.TotalVirtualMemory.ToString * My.Computer.Info.AvailableVirtualMemory.ToString)))
         ' 1048576 = 1024 * 1024 bytes per MB, so 8589934592 bytes shows as 8192 MB.
-        InfoText = InfoText & "Verfügbarer physischer Speicher:" & fra & " % von" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & vbCrLf
-        InfoText = InfoText & "Verfügbarer virtueller Speicher:" & vir & " % von" & Str(Fix(My.Computer.Info.TotalVirtualMemory.ToString / 1048576)) & " MB"
+        InfoText = InfoText & "Verfügbarer physischer Speicher:" & FreeRam & " % von" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & vbCrLf
+        InfoText = InfoText & "Verfügbarer virtueller Speicher:" & FreeVirtual & " % von" & Str(Fix(My.Computer.Info.TotalVirtualMemory.ToString / 1048576)) & " MB"
         ' The label is reassigned only when the text has changed.
         If Label1.Text = InfoText Then
             Exit Sub
@@ -164,8 +164,8 @@ Partial Public Class Form1
     Private Sub SysteminformationenAnzeigenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysteminformationenAnzeigenToolStripMenuItem1.Click
         On Error Resume Next
         Dim i
-        Dim cde As String
-        If My.Computer.Info.OSPlatform = "Win32NT" Then Else cde = ""
+        Dim Footnote As String
+        If My.Computer.Info.OSPlatform = "Win32NT" Then Else Footnote = ""
         Form9.TextBox1.Text = ""
 
         If Not Environment.Is64BitOperatingSystem Then
@@ -176,19 +176,19 @@ Partial Public Class Form1
 
         ' A total of exactly 3581 MB marks the figure with an asterisk and adds the footnote
         ' below.
-        If Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576) = 3581 Then cde = "*"
-        Form9.TextBox1.Text = Form9.TextBox1.Text & "Physischer Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & cde & vbCrLf
+        If Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576) = 3581 Then Footnote = "*"
+        Form9.TextBox1.Text = Form9.TextBox1.Text & "Physischer Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & Footnote & vbCrLf
         Form9.TextBox1.Text = Form9.TextBox1.Text & "Virtueller Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalVirtualMemory.ToString / 1048576)) & " MB" & vbCrLf
-        If cde = "*" Then
+        If Footnote = "*" Then
             Form9.TextBox1.Text = Form9.TextBox1.Text & "* Dieser Wert stellt die Obergrenze des ansprechbaren Arbeitsspeichers eines 32-bit-Betriebssystems dar. Möglicherweise ist tatsächlich mehr Speicher vorhanden." & vbCrLf
         End If
         Form9.TextBox1.Text = Form9.TextBox1.Text & "IP-Adressen:" & "*" & vbCrLf
         Dim v As Object = 1
         For i = 0 To 10
-            If Str(System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString) = "" Then GoTo Atomschleife
+            If Str(System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString) = "" Then GoTo NächsteAdresse
             Form9.TextBox1.Text = Form9.TextBox1.Text & Str(v) & ": " & System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString & vbCrLf
             v = v + 1
-Atomschleife:
+NächsteAdresse:
         Next
         Form9.TextBox1.Text = Form9.TextBox1.Text & "* Wenn sich dieser Computer innerhalb eines Netzwerks befindet, werden in einigen Fällen lokale IP-Adressen angezeigt. Klicken Sie oben rechts auf ""Eigene IP-Adresse ermitteln"", um die IP-Adresse anzuzeigen, welche Ihr Computer beim Zugriff auf das Internet verwendet." & vbCrLf
         Form9.TextBox1.Text = Form9.TextBox1.Text & "Bildschirmauflösung:" & Str(My.Computer.Screen.Bounds.Width) & " x" & Str(My.Computer.Screen.Bounds.Height) & " Pixel, Farbtiefe:" & Str(My.Computer.Screen.BitsPerPixel.ToString) & " bit"
@@ -199,11 +199,11 @@ Atomschleife:
         For i = 0 To 255
             Dim x As String = ""
             x = Environ(i)
-            If x = "" Then GoTo Atomschleife2
+            If x = "" Then GoTo NächsteVariable
             ' The leading space from Str is stripped, so 1 prints as "1".
             Form9.TextBox2.Text = Form9.TextBox2.Text & Microsoft.VisualBasic.Right(Str(v), Len(Str(v)) - 1) & ": " & x & vbCrLf
             v = v + 1
-Atomschleife2:
+NächsteVariable:
         Next
         ' The information window opens offset from the main window's top-left corner.
         Form9.Left = Me.Left + 30

@@ -83,25 +83,25 @@ Partial Public Class Form1
         If n = 7 Then HDDActivity7 = 1
     End Sub
 
-    Sub FileChanged(ByVal art As String, ByVal dn As String, ByVal bnr As String)
+    Sub FileChanged(ByVal art As String, ByVal pfad As String, ByVal bereich As String)
         On Error Resume Next
         ' A watcher often raises several events for one write. An event with the same action and
         ' path as the previous one, in the same clock second, is dropped. Only the last event is
         ' kept for this comparison.
-        If AddToList_Chk1 = art And AddToList_Chk2 = dn And AddToList_Chk3 = Format(Now, "dd.MM.yyyy HH:mm:ss") Then Exit Sub
+        If AddToList_Chk1 = art And AddToList_Chk2 = pfad And AddToList_Chk3 = Format(Now, "dd.MM.yyyy HH:mm:ss") Then Exit Sub
         ' This is a case-insensitive prefix match. Anything under the work folder is ignored, so
         ' writing the protocol file there does not log itself.
-        If Strings.Left(LCase(dn), Len(Form10.WorkDir.Text)) = LCase(Form10.WorkDir.Text) Then Exit Sub
+        If Strings.Left(LCase(pfad), Len(Form10.WorkDir.Text)) = LCase(Form10.WorkDir.Text) Then Exit Sub
         ' Events tagged "1" come from the Windows-folder watcher and go to the protocol file. All
         ' others go to the list.
-        If bnr = "1" Then
+        If bereich = "1" Then
             ' Turning the timer off and on again restarts its interval.
             Form10.Timer1.Enabled = False
             Form10.Timer1.Enabled = True
             ' File number 1 is also used when closing. It is closed right after the write so the
             ' number is free again.
             FileOpen(1, Form10.WorkDir.Text & "\BackProtection 9 - Protokoll.txt", OpenMode.Append)
-            PrintLine(1, Format(Now, "dd.MM.yyyy HH:mm:ss") & ": Änderung im Windows-Ordner festgestellt - " & art & " - " & dn)
+            PrintLine(1, Format(Now, "dd.MM.yyyy HH:mm:ss") & ": Änderung im Windows-Ordner festgestellt - " & art & " - " & pfad)
             FileClose(1)
         Else
             ' With more than 5 entries, one is removed before adding, so this method keeps the
@@ -109,15 +109,15 @@ Partial Public Class Form1
             If ListView1.Items.Count > 5 Then ListView1.Items.RemoveAt(ListView1.Items.Count - 1)
             ' Form1_Load starts the counter at 10000000, so the numbers keep eight digits: the list,
             ' sorted descending, shows the newest first, and the row removed above is the oldest.
-            LV2Up += 1
-            With ListView1.Items.Add(LV2Up)
+            ChangeNumber += 1
+            With ListView1.Items.Add(ChangeNumber)
                 .SubItems.Add(Format(Now, "dd.MM.yyyy HH:mm:ss"))
                 .SubItems.Add(art)
-                .SubItems.Add(dn)
+                .SubItems.Add(pfad)
             End With
         End If
         ' These values are kept for the duplicate check above.
-        AddToList_Chk1 = art : AddToList_Chk2 = dn : AddToList_Chk3 = Format(Now, "dd.MM.yyyy HH:mm:ss")
+        AddToList_Chk1 = art : AddToList_Chk2 = pfad : AddToList_Chk3 = Format(Now, "dd.MM.yyyy HH:mm:ss")
         Timer1.Enabled = True
     End Sub
 

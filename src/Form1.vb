@@ -46,7 +46,7 @@ Partial Public Class Form1
     ''' which numeric comparisons and arithmetic treat as zero, so an unset field behaves like 0
     ''' until it is first assigned.
     ''' </summary>
-    Dim LV2Up
+    Dim ChangeNumber
     Dim HDDActivity0
     ''' <summary>
     ''' These strings start as Nothing rather than an empty string. The = operator treats the two as
