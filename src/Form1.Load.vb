@@ -237,7 +237,6 @@ skipfile:
 
         ' Reset only when the load runs to the end. The early exits leave it at 1.
         StartUp = 0
-        GoTo Ende
 
 Ende:
 
@@ -254,10 +253,6 @@ Ende:
         If Me.WindowState = FormWindowState.Maximized Then LastWS = 2
 
         Panel5.Left = Panel4.Width / 2 - Panel5.Width / 2
-
-        Dim dummy
-        dummy = Panel4.Height
-        If dummy > 547 Then dummy = 547
 
         Panel2.Height = Panel4.Height - 8
 

@@ -193,7 +193,7 @@ Partial Public Class Form1
         End If
         Dim i
         For i = 0 To OpenFileDialog1.FileNames.Count - 1
-            ListView2.Items.Add(OpenFileDialog1.FileNames(i).ToString).SubItems.Add("Gesperrt")
+            ListView2.Items.Add(OpenFileDialog1.FileNames(i)).SubItems.Add("Gesperrt")
         Next
         ToolStrip3.Visible = True
     End Sub

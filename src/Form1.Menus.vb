@@ -52,14 +52,13 @@ Partial Public Class Form1
         HDDActivity6 = 0
         HDDActivity7 = 0
         InfoText = InfoText & vbCrLf & "Arbeitsspeicher:" & vbCrLf
-        ' The string operands are converted back to numbers for the division. With 8192 MB total
-        ' and 2048 MB available, the result is 25. Str keeps its leading space here, which
-        ' separates the number from the colon.
-        Dim FreeRam As String = Str(Fix((100 / My.Computer.Info.TotalPhysicalMemory.ToString * My.Computer.Info.AvailablePhysicalMemory.ToString)))
-        Dim FreeVirtual As String = Str(Fix((100 / My.Computer.Info.TotalVirtualMemory.ToString * My.Computer.Info.AvailableVirtualMemory.ToString)))
+        ' With 8192 MB total and 2048 MB available, the result is 25. Str keeps its leading space
+        ' here, which separates the number from the colon.
+        Dim FreeRam As String = Str(Fix((100 / My.Computer.Info.TotalPhysicalMemory * My.Computer.Info.AvailablePhysicalMemory)))
+        Dim FreeVirtual As String = Str(Fix((100 / My.Computer.Info.TotalVirtualMemory * My.Computer.Info.AvailableVirtualMemory)))
         ' 1048576 = 1024 * 1024 bytes per MB, so 8589934592 bytes shows as 8192 MB.
-        InfoText = InfoText & "Verfügbarer physischer Speicher:" & FreeRam & " % von" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & vbCrLf
-        InfoText = InfoText & "Verfügbarer virtueller Speicher:" & FreeVirtual & " % von" & Str(Fix(My.Computer.Info.TotalVirtualMemory.ToString / 1048576)) & " MB"
+        InfoText = InfoText & "Verfügbarer physischer Speicher:" & FreeRam & " % von" & Str(Fix(My.Computer.Info.TotalPhysicalMemory / 1048576)) & " MB RAM" & vbCrLf
+        InfoText = InfoText & "Verfügbarer virtueller Speicher:" & FreeVirtual & " % von" & Str(Fix(My.Computer.Info.TotalVirtualMemory / 1048576)) & " MB"
         ' The label is reassigned only when the text has changed.
         If Label1.Text = InfoText Then
             Exit Sub
@@ -156,7 +155,7 @@ Partial Public Class Form1
         Form7.ListBox1.Items.Clear()
         Dim i
         For i = 0 To OpenFileDialog1.FileNames.Count - 1
-            Form7.ListBox1.Items.Add(OpenFileDialog1.FileNames(i).ToString)
+            Form7.ListBox1.Items.Add(OpenFileDialog1.FileNames(i))
         Next
         Form7.ShowDialog()
     End Sub
@@ -164,8 +163,7 @@ Partial Public Class Form1
     Private Sub SysteminformationenAnzeigenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SysteminformationenAnzeigenToolStripMenuItem1.Click
         On Error Resume Next
         Dim i
-        Dim Footnote As String
-        If My.Computer.Info.OSPlatform = "Win32NT" Then Else Footnote = ""
+        Dim Footnote As String = ""
         Form9.TextBox1.Text = ""
 
         If Not Environment.Is64BitOperatingSystem Then
@@ -176,29 +174,28 @@ Partial Public Class Form1
 
         ' A total of exactly 3581 MB marks the figure with an asterisk and adds the footnote
         ' below.
-        If Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576) = 3581 Then Footnote = "*"
-        Form9.TextBox1.Text = Form9.TextBox1.Text & "Physischer Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalPhysicalMemory.ToString / 1048576)) & " MB RAM" & Footnote & vbCrLf
-        Form9.TextBox1.Text = Form9.TextBox1.Text & "Virtueller Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalVirtualMemory.ToString / 1048576)) & " MB" & vbCrLf
+        If Fix(My.Computer.Info.TotalPhysicalMemory / 1048576) = 3581 Then Footnote = "*"
+        Form9.TextBox1.Text = Form9.TextBox1.Text & "Physischer Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalPhysicalMemory / 1048576)) & " MB RAM" & Footnote & vbCrLf
+        Form9.TextBox1.Text = Form9.TextBox1.Text & "Virtueller Speicher insgesamt:" & Str(Fix(My.Computer.Info.TotalVirtualMemory / 1048576)) & " MB" & vbCrLf
         If Footnote = "*" Then
             Form9.TextBox1.Text = Form9.TextBox1.Text & "* Dieser Wert stellt die Obergrenze des ansprechbaren Arbeitsspeichers eines 32-bit-Betriebssystems dar. Möglicherweise ist tatsächlich mehr Speicher vorhanden." & vbCrLf
         End If
         Form9.TextBox1.Text = Form9.TextBox1.Text & "IP-Adressen:" & "*" & vbCrLf
         Dim v As Object = 1
         For i = 0 To 10
-            If Str(System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString) = "" Then GoTo NächsteAdresse
+            If System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString = "" Then GoTo NächsteAdresse
             Form9.TextBox1.Text = Form9.TextBox1.Text & Str(v) & ": " & System.Net.Dns.GetHostEntry(System.Net.Dns.GetHostName()).AddressList.GetValue(i).ToString & vbCrLf
             v = v + 1
 NächsteAdresse:
         Next
         Form9.TextBox1.Text = Form9.TextBox1.Text & "* Wenn sich dieser Computer innerhalb eines Netzwerks befindet, werden in einigen Fällen lokale IP-Adressen angezeigt. Klicken Sie oben rechts auf ""Eigene IP-Adresse ermitteln"", um die IP-Adresse anzuzeigen, welche Ihr Computer beim Zugriff auf das Internet verwendet." & vbCrLf
-        Form9.TextBox1.Text = Form9.TextBox1.Text & "Bildschirmauflösung:" & Str(My.Computer.Screen.Bounds.Width) & " x" & Str(My.Computer.Screen.Bounds.Height) & " Pixel, Farbtiefe:" & Str(My.Computer.Screen.BitsPerPixel.ToString) & " bit"
+        Form9.TextBox1.Text = Form9.TextBox1.Text & "Bildschirmauflösung:" & Str(My.Computer.Screen.Bounds.Width) & " x" & Str(My.Computer.Screen.Bounds.Height) & " Pixel, Farbtiefe:" & Str(My.Computer.Screen.BitsPerPixel) & " bit"
         Form9.TextBox2.Text = ""
         v = 1
         ' Environ with a number returns that entry as name=value. Empty results are skipped, and
         ' indices above 255 are never read.
         For i = 0 To 255
-            Dim x As String = ""
-            x = Environ(i)
+            Dim x As String = Environ(i)
             If x = "" Then GoTo NächsteVariable
             ' The leading space from Str is stripped, so 1 prints as "1".
             Form9.TextBox2.Text = Form9.TextBox2.Text & Microsoft.VisualBasic.Right(Str(v), Len(Str(v)) - 1) & ": " & x & vbCrLf
