@@ -229,8 +229,7 @@ NächsteVariable:
         Timer7.Enabled = False
         Dim response
         response = MsgBox("Möchten Sie, dass BackProtection automatisch beim Systemstart ausgeführt wird?", MsgBoxStyle.YesNo + MsgBoxStyle.Question)
-        ' MsgBox returns 6 for Yes and 7 for No.
-        If response = 6 Then
+        If response = MsgBoxResult.Yes Then
             SaveSetting("BackProtection Platform", "settings", "Auto", 1)
             Dim cu As Microsoft.Win32.RegistryKey
             cu = My.Computer.Registry.CurrentUser
@@ -244,7 +243,7 @@ NächsteVariable:
             regRun.Close()
             MsgBox("BackProtection wird beim Systemstart automatisch ausgeführt." & vbCrLf & vbCrLf & "Sie können diese Einstellung jederzeit unter ""Extras - Optionen"" ändern.", MsgBoxStyle.Information)
         End If
-        If response = 7 Then
+        If response = MsgBoxResult.No Then
             SaveSetting("BackProtection Platform", "settings", "Auto", 0)
             Dim cu As Microsoft.Win32.RegistryKey
             cu = My.Computer.Registry.CurrentUser
@@ -280,7 +279,7 @@ NächsteVariable:
         If Me.WindowState = FormWindowState.Minimized Then Form1WS()
         Dim response
         response = MsgBox("Möchten Sie jetzt prüfen, ob Aktualisierungen vorliegen?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Auf Aktualisierungen prüfen")
-        If response = 7 Then
+        If response = MsgBoxResult.No Then
             MsgBox("Über die Funktion ""? - Auf Aktualisierungen prüfen"" können Sie jederzeit prüfen, ob Aktualisierungen für dieses Produkt vorliegen.", MsgBoxStyle.Information, "Auf Aktualisierungen prüfen")
             Exit Sub
         End If
